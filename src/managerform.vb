@@ -26,7 +26,7 @@ Public Class managerform
     ''' The path is handed to explorer without first checking that it exists.
     ''' </summary>
     Function openModsFolder(ByVal path As String)
-        Process.Start("explorer", path)
+        Process.Start("explorer", $"""{path}""")
     End Function
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Delete the mod manager exe files in server folder if they exist
@@ -129,7 +129,7 @@ Public Class managerform
 
             ' Active Mods
             If Directory.Exists(modsFolder) Then
-                For Each dir In System.IO.Directory.GetDirectories(modsFolder)
+                For Each dir As String In System.IO.Directory.GetDirectories(modsFolder)
                     Dim dirInf As New System.IO.DirectoryInfo(dir)
 
                     listActiveMods.Items.Add(dirInf.Name)
@@ -137,7 +137,7 @@ Public Class managerform
             End If
 
             ' Inactive Mods
-            For Each dir In Directory.GetDirectories(storedMods)
+            For Each dir As String In Directory.GetDirectories(storedMods)
                 Dim dirInf As New DirectoryInfo(dir)
 
                 listInactiveMods.Items.Add(dirInf.Name)
