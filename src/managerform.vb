@@ -17,7 +17,7 @@ Public Class managerform
     ''' </summary>
     Function LogAction(ByVal action As String)
         If Not File.Exists(loggingFile) = True Then
-            File.WriteAllText(loggingFile, $"[{DateTime.Now.ToString("hh:mm:ss tt")}]{action}{vbCrLf}")
+            File.WriteAllText(loggingFile, $"[{DateTime.Now.ToString("hh:mm:ss tt")}] {action}{vbCrLf}")
         Else
             File.AppendAllText(loggingFile, $"[{DateTime.Now.ToString("hh:mm:ss tt")}] {action}{vbCrLf}")
         End If
@@ -103,7 +103,7 @@ Public Class managerform
                     End If
 
                     If settingFileLineData(i).ToLower.Contains("enable download") Then
-                        If settingFileLineData(i + 1).ToLower = "True" Then
+                        If settingFileLineData(i + 1).ToLower = "true" Then
                             'DL is on
                             btnDownloadMod.Visible = True
                             settingFileEnableDownload = settingFileLineData(i + 2)
@@ -227,14 +227,15 @@ Public Class managerform
                 End If
             Catch ex As Exception
                 infoModName.Text = "No config file detected"
+                infoModAuthor.Text = "No config file detected"
                 infoModDescription.Text = "No config file detected"
                 infoModVersion.Text = "No config file detected"
             End Try
-        End If
 
-        ' This keeps the other list's selection clear, so the transfer button can tell the
-        ' direction from whichever list is selected.
-        listInactiveMods.ClearSelected()
+            ' This keeps the other list's selection clear, so the transfer button can tell the
+            ' direction from whichever list is selected.
+            listInactiveMods.ClearSelected()
+        End If
     End Sub
 
     ''' <summary>
@@ -268,11 +269,11 @@ Public Class managerform
     End Sub
 
     Private Sub listInactiveMods_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listInactiveMods.SelectedIndexChanged
-        ' This keeps the other list's selection clear, so only one list is ever selected when the
-        ' transfer button runs.
-        listActiveMods.ClearSelected()
-
         If listInactiveMods.SelectedItems.Count > 0 Then
+            ' This keeps the other list's selection clear, so only one list is ever selected when the
+            ' transfer button runs.
+            listActiveMods.ClearSelected()
+
             Try
                 Dim jsonConfigFile As String = My.Computer.FileSystem.ReadAllText($"{storedMods}\{listInactiveMods.SelectedItem.ToString}\mod.config.json")
                 Dim infoFromJson As JObject = JObject.Parse(jsonConfigFile)
@@ -309,6 +310,7 @@ Public Class managerform
                 End If
             Catch ex As Exception
                 infoModName.Text = "No config file detected"
+                infoModAuthor.Text = "No config file detected"
                 infoModDescription.Text = "No config file detected"
                 infoModVersion.Text = "No config file detected"
             End Try

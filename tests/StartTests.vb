@@ -35,4 +35,79 @@ Public Class StartTests
         End Using
         Assert.False(File.Exists(Path.Combine(Folder, "config.txt")))
     End Sub
+
+    <Fact>
+    Sub ServerPathNoneManagesTheModsBesideTheProgramAndAFolderThatFolders()
+        Lay("Here")
+        File.WriteAllText(Path.Combine(Folder, "config.txt"), "Server Path:" & vbCrLf & "NONE")
+        Using form = Open()
+            Assert.Equal({"Here"}, Items(Find(Of ListBox)(form, "listActiveMods")))
+            Assert.Equal("", form.Text)
+        End Using
+
+        Dim other = Path.Combine(Folder, "user", "other")
+        Directory.CreateDirectory(Path.Combine(other, "user", "mods", "There"))
+        File.WriteAllText(Path.Combine(Folder, "config.txt"), "Server Path:" & vbCrLf & other)
+        Using form = Open()
+            Assert.Equal({"There"}, Items(Find(Of ListBox)(form, "listActiveMods")))
+            Assert.True(Directory.Exists(Path.Combine(other, "user", "managed-mods")))
+            Assert.Equal($"Server: {other}", form.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub EnableDownloadTrueShowsTheDownloadButtonAndAnythingElseHidesIt()
+        Lay()
+        For Each value In {"True", "False"}
+            File.WriteAllText(Path.Combine(Folder, "config.txt"), "Server Path:" & vbCrLf & "None" & vbCrLf & "Enable Download:" & vbCrLf & value)
+            Using form = Open()
+                Assert.Equal(value = "True", Find(Of AEButton)(form, "btnDownloadMod").Visible)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Sub EachStartIsLoggedAndLogActionAddsTimedEntries()
+        Lay()
+        Dim log = Path.Combine(Folder, "modmanager.log")
+        Open().Dispose()
+        Using form = Open()
+            Dim lines = File.ReadAllLines(log)
+            Assert.Equal("AE-MODMANAGER BY LANRETEC", lines(0))
+            Assert.Equal(3, lines.Length)
+            Assert.All(lines.Skip(1), Sub(line) Assert.Matches("^\[\d\d:\d\d:\d\d [AP]M\]\[APP\] Opened by user$", line))
+
+            File.Delete(log)
+            form.LogAction("first")
+            form.LogAction("second")
+            lines = File.ReadAllLines(log)
+            Assert.Equal(2, lines.Length)
+            Assert.Matches("^\[\d\d:\d\d:\d\d [AP]M\] first$", lines(0))
+            Assert.Matches("^\[\d\d:\d\d:\d\d [AP]M\] second$", lines(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub StartDeletesTheBuildFilesBesideTheProgram()
+        Lay()
+        Dim files = {"AE-ModManager.exe.config", "AE-ModManager.pdb", "AE-ModManager.xml", "Newtonsoft.Json.xml"}.Select(Function(name) Path.Combine(Folder, name))
+        For Each file In files
+            IO.File.WriteAllText(file, "")
+        Next
+        Open().Dispose()
+        Assert.All(files, Sub(file) Assert.False(IO.File.Exists(file)))
+    End Sub
+
+    <Fact>
+    Sub MissingModsFolderShowsTheWarningAndClearsTheTitle()
+        Lay()
+        Dim other = Path.Combine(Folder, "user", "other")
+        File.WriteAllText(Path.Combine(Folder, "config.txt"), "Server Path:" & vbCrLf & other)
+        Using form = Open()
+            Assert.True(Find(Of Panel)(form, "panelFolderNotFound").Visible)
+            Assert.False(Find(Of Panel)(form, "panelNormal").Visible)
+            Assert.StartsWith($"{other}\user\mods was not found!", Find(Of AEInfoButton)(form, "btnAEWarning").Text)
+            Assert.Equal("", form.Text)
+        End Using
+    End Sub
 End Class
