@@ -7,8 +7,8 @@ Public Class managerform
     Private configFile = $"{curDir}\config.txt"
     Private loggingFile = $"{curDir}\modmanager.log"
 
-    Dim modsFolder = ""
-    Dim storedMods = ""
+    Dim modsFolder = $"{curDir}\user\mods"
+    Dim storedMods = $"{curDir}\user\managed-mods"
     Dim dlLink = "https://downloads.example/releases/2.1.4/all-in-one-v2-2.1.4.rar"
 
     ''' <summary>
