@@ -28,7 +28,7 @@ Public Class managerform
     Function openModsFolder(ByVal path As String)
         Process.Start("explorer", $"""{path}""")
     End Function
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub managerform_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Delete the mod manager exe files in server folder if they exist
         Dim filesToDelete As String() = {$"{curDir}\AE-ModManager.exe.config", $"{curDir}\AE-ModManager.pdb", $"{curDir}\AE-ModManager.xml", $"{curDir}\Newtonsoft.Json.xml"}
 
