@@ -41,7 +41,7 @@ Public Class managerform
                 End If
             Next
         Catch ex As Exception
-            Console.WriteLine("IOFileError: " + ex.Message.ToString)
+            Console.WriteLine("IOFileError: " + ex.Message)
         End Try
 
 
@@ -199,29 +199,25 @@ Public Class managerform
                 If infoFromJson.ContainsKey("name") Then
                     ' A string value shows without quotes. An object or array value shows as its
                     ' JSON text.
-                    Dim modName = infoFromJson("name").ToString
-                    infoModName.Text = modName
+                    infoModName.Text = infoFromJson("name").ToString
                 Else
                     infoModName.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("author") Then
-                    Dim modAuthor = infoFromJson("author").ToString
-                    infoModAuthor.Text = modAuthor
+                    infoModAuthor.Text = infoFromJson("author").ToString
                 Else
                     infoModAuthor.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("description") Then
-                    Dim modDesc = infoFromJson("description").ToString
-                    infoModDescription.Text = modDesc
+                    infoModDescription.Text = infoFromJson("description").ToString
                 Else
                     infoModDescription.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("version") Then
-                    Dim modVersion = infoFromJson("version").ToString
-                    infoModVersion.Text = modVersion
+                    infoModVersion.Text = infoFromJson("version").ToString
                 Else
                     infoModVersion.Text = "None specified"
                 End If
@@ -282,29 +278,25 @@ Public Class managerform
 
                 ' Display information while browsing mods
                 If infoFromJson.ContainsKey("name") Then
-                    Dim modName = infoFromJson("name").ToString
-                    infoModName.Text = modName
+                    infoModName.Text = infoFromJson("name").ToString
                 Else
                     infoModName.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("author") Then
-                    Dim modAuthor = infoFromJson("author").ToString
-                    infoModAuthor.Text = modAuthor
+                    infoModAuthor.Text = infoFromJson("author").ToString
                 Else
                     infoModAuthor.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("description") Then
-                    Dim modDesc = infoFromJson("description").ToString
-                    infoModDescription.Text = modDesc
+                    infoModDescription.Text = infoFromJson("description").ToString
                 Else
                     infoModDescription.Text = "None specified"
                 End If
 
                 If infoFromJson.ContainsKey("version") Then
-                    Dim modVersion = infoFromJson("version").ToString
-                    infoModVersion.Text = modVersion
+                    infoModVersion.Text = infoFromJson("version").ToString
                 Else
                     infoModVersion.Text = "None specified"
                 End If
